@@ -22,6 +22,7 @@ Partial Class ColdStop
 	Public WithEvents mnuOrder As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuUnlock As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuInfo As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
 	Public WithEvents Option1 As System.Windows.Forms.RadioButton
@@ -60,6 +61,7 @@ Partial Class ColdStop
         Me.mnuOrder = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUnlock = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.Option1 = New System.Windows.Forms.RadioButton()
         Me.Pausebtn = New System.Windows.Forms.Button()
         Me.httpremove = New System.Windows.Forms.Button()
@@ -97,7 +99,7 @@ Partial Class ColdStop
         '
         'mnuInfo
         '
-        Me.mnuInfo.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuWhat, Me.mnuOrder, Me.mnuUnlock, Me.mnuExit})
+        Me.mnuInfo.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuWhat, Me.mnuOrder, Me.mnuUnlock, Me.mnuHelp, Me.mnuExit})
         Me.mnuInfo.Name = "mnuInfo"
         Me.mnuInfo.Size = New System.Drawing.Size(40, 20)
         Me.mnuInfo.Text = "Info"
@@ -119,6 +121,12 @@ Partial Class ColdStop
         Me.mnuUnlock.Name = "mnuUnlock"
         Me.mnuUnlock.Size = New System.Drawing.Size(137, 22)
         Me.mnuUnlock.Text = "Unlock"
+        '
+        'mnuHelp
+        '
+        Me.mnuHelp.Name = "mnuHelp"
+        Me.mnuHelp.Size = New System.Drawing.Size(137, 22)
+        Me.mnuHelp.Text = "Help"
         '
         'mnuExit
         '

@@ -211,7 +211,7 @@ Partial Friend Class ColdStop
 
         Dim TypeIe, Sound_Filename As String
         Sound_Filename = CStr(Windows.Forms.Application.StartupPath.ToString + "\") & Trim(Combo2.Text.ToString) & ".wav"
-        If Combo2.Text = "Select Sound Options".ToString Then
+        If Combo2.Text = " Select Sound Options".ToString Then
             Sound_Filename = ""
         End If
         Dim rString, newString As String
@@ -245,9 +245,9 @@ Partial Friend Class ColdStop
                 If Not newString.Contains("www.".ToString) Then
                     xspot = InStr(8, newString, ".") + 3
                     rString = Microsoft.VisualBasic.Left(newString, xspot)
-                    If recordsite.Items.Contains(rString.ToString) Then
-                        Exit Sub 'if sitelinks ctains value
-                    End If
+                End If
+                If recordsite.Items.Contains(rString.ToString) Then
+                    Exit Sub 'if sitelinks ctains value
                 End If
                 IETitle = Combo1.Text
                 myname = IE.Document
@@ -305,7 +305,7 @@ Partial Friend Class ColdStop
         Combo1.SelectedIndex = 1
     End Sub
 
-    Private Sub mnuHelp_Click()
+    Private Sub mnuHelp_Click() Handles mnuHelp.Click
         Qhelp.Show()
     End Sub
 
@@ -540,7 +540,7 @@ dlerr:
         Dim iNextAvailable As Integer
 
         If Not System.IO.File.Exists("C:\Program Files\Coldstop Popup Killer\SiteLinks.txt") = True Then
-            System.IO.File.Create("C:\Program Files\Coldstop Popup Killer\SiteLinks.txt")
+            System.IO.File.Create("C:\Program Files\Coldstop Popup Killer\SiteLinks.txt").Close()
         End If
         iNextAvailable = FreeFile()
         FileOpen(iNextAvailable, "C:\Program Files\Coldstop Popup Killer\SiteLinks.txt", OpenMode.Output)
