@@ -135,11 +135,16 @@ Partial Friend Class ColdStop
         Dim procs As Process() = Process.GetProcesses
         Dim proc As Process
         For Each proc In procs
+            ' Skips a process that has ended since the list was taken
+            On Error GoTo procfix
             If proc.ToString = "ColdStop".ToString Then
                 MsgBox("Coldstop is already running", MsgBoxStyle.Exclamation)
                 End
             End If
+procfix:
+            On Error GoTo -1
         Next proc
+        On Error GoTo 0
         loadlinks()
     End Sub
 
