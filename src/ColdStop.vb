@@ -283,7 +283,7 @@ procfix:
         'Remove title from combo list
         Dim currentitem, edititem As String
         If Combo1.Items.Count > 1 Then
-            Combo1.Items.RemoveAt(Combo1.Items.Item(0))
+            Combo1.Items.RemoveAt(0)
         End If
         Combo1.SelectedIndex = 0
         currentitem = Combo1.Text
@@ -305,7 +305,7 @@ procfix:
         currentitem = Microsoft.VisualBasic.Left(Combo1.Text, Len(edititem) - 3)
         Combo1.Items.Add(currentitem)
         If Combo1.Items.Count > 1 Then
-            Combo1.Items.RemoveAt(Combo1.Items.Item(0))
+            Combo1.Items.RemoveAt(0)
         End If
         Combo1.SelectedIndex = 1
     End Sub

@@ -11,12 +11,14 @@ Public Class PopupTests
 
     <Fact>
     Public Sub SecondWindowIsClosedAndFirstStaysWithNoSound()
-        LoadedColdStop()
+        Dim main As ColdStop = LoadedColdStop()
         Dim sound As Media.SoundPlayer = LastSound()
         File.WriteAllLines(Windows, {"http://www.news.com/index.html", "http://ads.popup.com/x.asp"})
         Assert.True(Pump(Function() Lines(Windows).Length = 1))
         Assert.Equal({"http://www.news.com/index.html"}, Lines(Windows))
         Assert.Same(sound, LastSound())
+        ' The hidden list of open windows keeps one entry for the one window as the timer ticks on.
+        Assert.False(Pump(Function() main.Combo1.Items.Count > 1, 0.5))
     End Sub
 
     <Fact>
