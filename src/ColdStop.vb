@@ -587,6 +587,7 @@ dlerr:
             End If
 
 tabfix:
+            On Error GoTo -1
         Next
 
     End Sub
