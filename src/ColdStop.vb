@@ -52,6 +52,8 @@ Partial Friend Class ColdStop
         If registrykey Is Nothing Then
             Dim openit As New notefy
             openit.Show()
+        Else
+            registrykey.Close()
         End If
     End Sub
     Sub EncryptData()
@@ -137,7 +139,7 @@ Partial Friend Class ColdStop
         For Each proc In procs
             ' Skips a process that has ended since the list was taken
             On Error GoTo procfix
-            If proc.ToString = "ColdStop".ToString Then
+            If proc.ProcessName = "ColdStop".ToString And proc.Id <> Process.GetCurrentProcess.Id Then
                 MsgBox("Coldstop is already running", MsgBoxStyle.Exclamation)
                 End
             End If

@@ -12,11 +12,11 @@ Public Class notefy
             If regKey Is Nothing Then
                 regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\ColdStop Popup Killer\\Notify")
 
-                regKey.Close()
                 ' Unchecking never removes the key.
                 MsgBox("This warning message is disabled.", MsgBoxStyle.Information)
 
             End If
+            regKey.Close()
 
 
         End If
