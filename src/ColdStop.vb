@@ -128,9 +128,9 @@ Partial Friend Class ColdStop
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ColdStop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        'Check If user was previously unlocked
+        'Show the notice unless it was turned off
         Call checkfornag()
 
         ' Retrieve array of all running processes
@@ -214,15 +214,15 @@ procfix:
         Dim ieArray(1) As Object
         Dim i As Short
         Dim j As Short
-        Dim xixi As Integer
+        Dim ieCount As Integer
 
         Dim TypeIe, Sound_Filename As String
         Sound_Filename = CStr(Windows.Forms.Application.StartupPath.ToString + "\") & Trim(Combo2.Text.ToString) & ".wav"
         If Combo2.Text = " Select Sound Options".ToString Then
             Sound_Filename = ""
         End If
-        Dim rString, newString As String
-        Dim xspot As Integer
+        Dim siteAddress, pageAddress As String
+        Dim siteLength As Integer
 
         If Pausebtn.Text = "Resume" Then ' paused out state
             'do nothing
@@ -238,28 +238,28 @@ procfix:
             If blnShift Then
                 Exit Sub 'waiting for shift button release
             End If
-            xixi = 0
+            ieCount = 0
             For Each IE In SWs
                 If IE.Name.ToString.Contains("Internet Explorer") Then
-                    xixi = xixi + 1 'if more than 2 then ie window 2 will close at return Else
+                    ieCount = ieCount + 1 'from the second window on, each window is closed below
                 End If
-                newString = IE.Document.Url.ToString
-                If newString.Contains("www.".ToString) Then
-                    xspot = InStr(13, newString, ".") + 3
-                    rString = Microsoft.VisualBasic.Left(newString, xspot)
+                pageAddress = IE.Document.Url.ToString
+                If pageAddress.Contains("www.".ToString) Then
+                    siteLength = InStr(13, pageAddress, ".") + 3
+                    siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
                 End If
 
-                If Not newString.Contains("www.".ToString) Then
-                    xspot = InStr(8, newString, ".") + 3
-                    rString = Microsoft.VisualBasic.Left(newString, xspot)
+                If Not pageAddress.Contains("www.".ToString) Then
+                    siteLength = InStr(8, pageAddress, ".") + 3
+                    siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
                 End If
-                If recordsite.Items.Contains(rString.ToString) Then
+                If recordsite.Items.Contains(siteAddress.ToString) Then
                     Exit Sub 'if sitelinks ctains value
                 End If
                 IETitle = Combo1.Text
                 myname = IE.Document
-                If xixi > 1 Then 'if more than 1 popups or IEs open.
-                    If xixi > 1 Or Microsoft.VisualBasic.Left(IE.Url.ToString, 10) = "http://fad" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "asp" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Gif" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Swf" Or IE.MenuBar = False Then
+                If ieCount > 1 Then 'if more than 1 popups or IEs open.
+                    If ieCount > 1 Or Microsoft.VisualBasic.Left(IE.Url.ToString, 10) = "http://fad" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "asp" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Gif" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Swf" Or IE.MenuBar = False Then
                         IE.Quit()
                     End If
                     If Not Sound_Filename = "" Then
@@ -561,30 +561,30 @@ dlerr:
     End Sub
 
     Private Sub DetectIEtimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetectIEtimer.Tick
-        Dim xixi As Integer
+        Dim ieCount As Integer
         Dim SWs As New SHDocVw.ShellWindows
         Dim IE As SHDocVw.InternetExplorer
-        Dim rString As String
-        Dim newString As String
-        Dim xspot As Integer
-        xixi = 0
+        Dim siteAddress As String
+        Dim pageAddress As String
+        Dim siteLength As Integer
+        ieCount = 0
         Dim tester As String = "http//www"
         For Each IE In SWs
             ' Takes out the best buy damn tab thing
             On Error GoTo tabfix
 
             If IE.Name.ToString.Contains("Internet Explorer") Then
-                newString = IE.Document.Url.ToString
-                If newString.Contains("www.".ToString) Then
-                    xspot = InStr(13, newString, ".") + 3
-                    rString = Microsoft.VisualBasic.Left(newString, xspot)
-                    currentIEBox.Text = rString.ToString
+                pageAddress = IE.Document.Url.ToString
+                If pageAddress.Contains("www.".ToString) Then
+                    siteLength = InStr(13, pageAddress, ".") + 3
+                    siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
+                    currentIEBox.Text = siteAddress.ToString
                 End If
 
-                If Not newString.Contains("www.".ToString) Then
-                    xspot = InStr(8, newString, ".") + 3
-                    rString = Microsoft.VisualBasic.Left(newString, xspot)
-                    currentIEBox.Text = rString.ToString
+                If Not pageAddress.Contains("www.".ToString) Then
+                    siteLength = InStr(8, pageAddress, ".") + 3
+                    siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
+                    currentIEBox.Text = siteAddress.ToString
                 End If
             End If
 
