@@ -35,7 +35,7 @@ Partial Friend Class ColdStop
     End Sub
 
     Private Sub ColdStop_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim response As String
+        Dim response As MsgBoxResult
         response = MsgBox("Do you want to exit now?", MsgBoxStyle.YesNo, "Exit Now?")
         If response = MsgBoxResult.Yes Then
             End
@@ -139,7 +139,7 @@ Partial Friend Class ColdStop
         For Each proc In procs
             ' Skips a process that has ended since the list was taken
             On Error GoTo procfix
-            If proc.ProcessName = "ColdStop".ToString And proc.Id <> Process.GetCurrentProcess.Id Then
+            If proc.ProcessName = "ColdStop" And proc.Id <> Process.GetCurrentProcess.Id Then
                 MsgBox("Coldstop is already running", MsgBoxStyle.Exclamation)
                 End
             End If
@@ -176,7 +176,7 @@ procfix:
     End Sub
 
     Public Sub mnuOrder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOrder.Click
-        If Pausebtn.Text = "Pause".ToString Then
+        If Pausebtn.Text = "Pause" Then
             Pausebtn.PerformClick()
         End If
 
@@ -217,8 +217,8 @@ procfix:
         Dim ieCount As Integer
 
         Dim TypeIe, Sound_Filename As String
-        Sound_Filename = CStr(Windows.Forms.Application.StartupPath.ToString + "\") & Trim(Combo2.Text.ToString) & ".wav"
-        If Combo2.Text = " Select Sound Options".ToString Then
+        Sound_Filename = Windows.Forms.Application.StartupPath + "\" & Trim(Combo2.Text) & ".wav"
+        If Combo2.Text = " Select Sound Options" Then
             Sound_Filename = ""
         End If
         Dim siteAddress, pageAddress As String
@@ -240,26 +240,26 @@ procfix:
             End If
             ieCount = 0
             For Each IE In SWs
-                If IE.Name.ToString.Contains("Internet Explorer") Then
+                If IE.Name.Contains("Internet Explorer") Then
                     ieCount = ieCount + 1 'from the second window on, each window is closed below
                 End If
                 pageAddress = IE.Document.Url.ToString
-                If pageAddress.Contains("www.".ToString) Then
+                If pageAddress.Contains("www.") Then
                     siteLength = InStr(13, pageAddress, ".") + 3
                     siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
                 End If
 
-                If Not pageAddress.Contains("www.".ToString) Then
+                If Not pageAddress.Contains("www.") Then
                     siteLength = InStr(8, pageAddress, ".") + 3
                     siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
                 End If
-                If recordsite.Items.Contains(siteAddress.ToString) Then
+                If recordsite.Items.Contains(siteAddress) Then
                     Exit Sub 'if sitelinks ctains value
                 End If
                 IETitle = Combo1.Text
                 myname = IE.Document
                 If ieCount > 1 Then 'if more than 1 popups or IEs open.
-                    If ieCount > 1 Or Microsoft.VisualBasic.Left(IE.Url.ToString, 10) = "http://fad" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "asp" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Gif" Or Microsoft.VisualBasic.Right(IE.Url.ToString, 3) = "Swf" Or IE.MenuBar = False Then
+                    If ieCount > 1 Or Microsoft.VisualBasic.Left(IE.Url, 10) = "http://fad" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "asp" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "Gif" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "Swf" Or IE.MenuBar = False Then
                         IE.Quit()
                     End If
                     If Not Sound_Filename = "" Then
@@ -270,11 +270,11 @@ procfix:
             myname = Nothing
         End If
         For Each IE In SWs
-            If Microsoft.VisualBasic.Left(IE.URL.ToString, 1) = "h" Then
-                Combo1.Items.Add(IE.URL.ToString)
+            If Microsoft.VisualBasic.Left(IE.Url, 1) = "h" Then
+                Combo1.Items.Add(IE.Url)
             End If
-            If Microsoft.VisualBasic.Left(IE.URL.ToString, 1) = "j" Then
-                Combo1.Items.Add(IE.URL.ToString)
+            If Microsoft.VisualBasic.Left(IE.Url, 1) = "j" Then
+                Combo1.Items.Add(IE.Url)
             End If
         Next
         listfix()
@@ -324,25 +324,25 @@ procfix:
 
     Public Sub PlaySound(ByRef strfilename As String)
         If Combo2.Text = " Aircrash" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\aircrash.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\aircrash.wav"
         ElseIf Combo2.Text = " Beep" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\beep.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\beep.wav"
         ElseIf Combo2.Text = " Candrop" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\Drop.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\Drop.wav"
         ElseIf Combo2.Text = " Giggle" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\giggle.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\giggle.wav"
         ElseIf Combo2.Text = " Gunshot" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\Gunshot.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\Gunshot.wav"
         ElseIf Combo2.Text = " Jackhammer" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\jackhammer.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\jackhammer.wav"
         ElseIf Combo2.Text = " Juiced" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\electric.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\electric.wav"
         ElseIf Combo2.Text = " Punch" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\Punch.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\Punch.wav"
         ElseIf Combo2.Text = " Scream" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\Scream.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\Scream.wav"
         ElseIf Combo2.Text = " Whitenoise" Then
-            strfilename = CStr(Windows.Forms.Application.StartupPath.ToString + "\whitenoise.wav")
+            strfilename = Windows.Forms.Application.StartupPath + "\whitenoise.wav"
         Else
             Return
         End If
@@ -515,12 +515,12 @@ dlerr:
         Dim itemstr As String
 
 
-        If recordsite.Items.Contains(currentIEBox.Text.ToString) Then
+        If recordsite.Items.Contains(currentIEBox.Text) Then
             MsgBox("List already contains this address!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
-        fixieurl = currentIEBox.Text.ToString
+        fixieurl = currentIEBox.Text
         If fixieurl = "" Then
             MsgBox("No site url entered")
             Exit Sub
@@ -536,7 +536,7 @@ dlerr:
             itemstr = Microsoft.VisualBasic.Left(fixieurl, itemis + 3)
         End If
 
-        recordsite.Items.Add(currentIEBox.Text.ToString)
+        recordsite.Items.Add(currentIEBox.Text)
         sitelinkstext()
     End Sub
     Sub sitelinkstext()
@@ -573,18 +573,18 @@ dlerr:
             ' Takes out the best buy damn tab thing
             On Error GoTo tabfix
 
-            If IE.Name.ToString.Contains("Internet Explorer") Then
+            If IE.Name.Contains("Internet Explorer") Then
                 pageAddress = IE.Document.Url.ToString
-                If pageAddress.Contains("www.".ToString) Then
+                If pageAddress.Contains("www.") Then
                     siteLength = InStr(13, pageAddress, ".") + 3
                     siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
-                    currentIEBox.Text = siteAddress.ToString
+                    currentIEBox.Text = siteAddress
                 End If
 
-                If Not pageAddress.Contains("www.".ToString) Then
+                If Not pageAddress.Contains("www.") Then
                     siteLength = InStr(8, pageAddress, ".") + 3
                     siteAddress = Microsoft.VisualBasic.Left(pageAddress, siteLength)
-                    currentIEBox.Text = siteAddress.ToString
+                    currentIEBox.Text = siteAddress
                 End If
             End If
 
@@ -613,7 +613,7 @@ tabfix:
         'Finally, remove it! 
         recordsite.Items.RemoveAt(index)
         sitelinkstext()
-        MsgBox(temp.ToString + " has been deleted")
+        MsgBox(temp + " has been deleted")
 
     End Sub
 End Class
