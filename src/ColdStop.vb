@@ -152,8 +152,6 @@ procfix:
 
     Sub loadlinks()
         Dim MyStreamReader As StreamReader = New StreamReader("C:\Program Files\Coldstop Popup Killer\SiteLinks.txt")
-        Dim itemz As Integer
-        itemz = 0
         Do Until MyStreamReader.EndOfStream
             recordsite.Items.Add(MyStreamReader.ReadLine())
         Loop
@@ -209,14 +207,10 @@ procfix:
         End If
 
         On Error Resume Next
-        Dim IETitle As String
-        Dim myname As Object
-        Dim ieArray(1) As Object
-        Dim i As Short
         Dim j As Short
         Dim ieCount As Integer
 
-        Dim TypeIe, Sound_Filename As String
+        Dim Sound_Filename As String
         Sound_Filename = Windows.Forms.Application.StartupPath + "\" & Trim(Combo2.Text) & ".wav"
         If Combo2.Text = " Select Sound Options" Then
             Sound_Filename = ""
@@ -256,8 +250,6 @@ procfix:
                 If recordsite.Items.Contains(siteAddress) Then
                     Exit Sub 'if sitelinks ctains value
                 End If
-                IETitle = Combo1.Text
-                myname = IE.Document
                 If ieCount > 1 Then 'if more than 1 popups or IEs open.
                     If ieCount > 1 Or Microsoft.VisualBasic.Left(IE.Url, 10) = "http://fad" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "asp" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "Gif" Or Microsoft.VisualBasic.Right(IE.Url, 3) = "Swf" Or IE.MenuBar = False Then
                         IE.Quit()
@@ -267,7 +259,6 @@ procfix:
                     End If
                 End If
             Next
-            myname = Nothing
         End If
         For Each IE In SWs
             If Microsoft.VisualBasic.Left(IE.Url, 1) = "h" Then
@@ -278,12 +269,11 @@ procfix:
             End If
         Next
         listfix()
-        IETitle = Combo1.Text
     End Sub
 
     Private Sub listfix()
         'Remove title from combo list
-        Dim currentitem, edititem As String
+        Dim currentitem As String
         If Combo1.Items.Count > 1 Then
             Combo1.Items.RemoveAt(0)
         End If
@@ -296,9 +286,7 @@ procfix:
 
     Private Sub relistfix()
         Dim currentitem, edititem As String
-        Dim edititemint, iteminttillcolon As Integer
-        currentitem = Combo1.Text
-        edititemint = InStr(12, Combo1.Text, ":")
+        Dim iteminttillcolon As Integer
         iteminttillcolon = Len(Combo1.Text)
         iteminttillcolon = iteminttillcolon - 28
         edititem = Microsoft.VisualBasic.Right((Combo1.Text), iteminttillcolon)
@@ -543,7 +531,6 @@ dlerr:
         ' write the trusted sites list to the links file
 
         Dim LINEBLOCK As Object
-        Dim SITE_ARRAY() As Object
         Dim iNextAvailable As Integer
 
         If Not System.IO.File.Exists("C:\Program Files\Coldstop Popup Killer\SiteLinks.txt") = True Then
@@ -561,14 +548,11 @@ dlerr:
     End Sub
 
     Private Sub DetectIEtimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetectIEtimer.Tick
-        Dim ieCount As Integer
         Dim SWs As New SHDocVw.ShellWindows
         Dim IE As SHDocVw.InternetExplorer
         Dim siteAddress As String
         Dim pageAddress As String
         Dim siteLength As Integer
-        ieCount = 0
-        Dim tester As String = "http//www"
         For Each IE In SWs
             ' Takes out the best buy damn tab thing
             On Error GoTo tabfix
