@@ -3,9 +3,7 @@ Imports System.Windows.Forms
 Public Class remind
 
     Private Sub txtTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTime.TextChanged
-        Dim time As String = txtTime.Text
-        Dim Tv As Integer = CInt(time)
-        If Tv = 0 Then
+        If CInt(txtTime.Text) = 0 Then
             Me.Close()
         End If
 
@@ -19,10 +17,7 @@ Public Class remind
     ''' Ticks every second; the text change it causes closes the form at zero, about 60 seconds in.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim time As String = txtTime.Text
-        Dim Tv As Integer = CInt(time)
-        Dim Tx As Integer = Tv - 1
-        txtTime.Text = CStr(Tx)
+        txtTime.Text = CStr(CInt(txtTime.Text) - 1)
 
     End Sub
 
